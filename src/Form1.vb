@@ -648,6 +648,8 @@ Public Class Form1
 
         If Not OEfound Then Exit Sub
 
+        ' The binding stores the new width only after this handler has run.
+        My.Settings.trkWidth = trkWidth.Value
         trackWidthDisplay.Text = My.Settings.trkWidth
         ' The range trkno..trkno+colours is inclusive. It covers the outline track and every band
         ' track.
