@@ -111,10 +111,11 @@ Public Class FormTests
     <Fact>
     Public Sub Open_RestoresPositionMarksHistoryAndGatesUnpaid()
         settings.location = New Point(5000, 40)
+        settings.trkWidth = 9
         Open()
         Assert.Equal(New Point(CInt(winW / 2 - form.Width / 2), 40), form.Location)
         Assert.Equal("Open", hsh("History"))
-        Assert.Equal(settings.trkWidth.ToString, form.trackWidthDisplay.Text)
+        Assert.Equal("9", form.trackWidthDisplay.Text)
         Assert.True(form.TableLayoutPanel2.Enabled)
         Assert.False(form.FindBtn.Enabled)
         Assert.False(form.settingsButton.Enabled)
