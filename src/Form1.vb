@@ -157,7 +157,7 @@ Public Class Form1
 
         For i As Integer = 0 To dgvcount
             olddate = DGV1.Rows(i).Cells(0).Value
-            If olddate.Second = oldsecs.Second Then
+            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
                 oldsecs = olddate
                 Continue For
             End If
@@ -187,8 +187,8 @@ Public Class Form1
             currentAlt = DGV1.Rows(j).Cells(1).Value
             If currentAlt < lowAlt Then lowAlt = currentAlt
             If currentAlt > highAlt Then highAlt = currentAlt
-            minAlt.Value = m2f(lowAlt)
-            maxAlt.Value = m2f(highAlt)
+            minAlt.Value = Math.Max(m2f(lowAlt), minAlt.Minimum)
+            maxAlt.Value = Math.Max(m2f(highAlt), maxAlt.Minimum)
         Next
     End Sub
 
@@ -213,14 +213,16 @@ Public Class Form1
                 If currentAlt > highAlt Then highAlt = currentAlt
                 ' Each assignment fires the ValueChanged handlers below, which keep maxAlt at
                 ' least 50 above minAlt. NumericUpDown throws if a value falls outside its
-                ' Minimum/Maximum.
-                minAlt.Value = m2f(lowAlt)
-                maxAlt.Value = m2f(highAlt)
+                ' Minimum/Maximum, so a ground or sub-zero value below Minimum is raised to it.
+                minAlt.Value = Math.Max(m2f(lowAlt), minAlt.Minimum)
+                maxAlt.Value = Math.Max(m2f(highAlt), maxAlt.Minimum)
             Next
         Else
             lowAlt = f2m(My.Settings.minalt)
             highAlt = f2m(My.Settings.maxalt)
         End If
+        ' Rows all at one altitude leave no range to divide by; one metre more puts them in band 1.
+        If highAlt = lowAlt Then highAlt = lowAlt + 1
 
         Me.Refresh()
         Dim trackName As String = Nothing
@@ -289,10 +291,9 @@ Public Class Form1
 
             If tColour = 0 Then counter = 1
 
-            ' Only the seconds component is compared. Consecutive rows in the same second are
-            ' dropped, and so are rows exactly a whole number of minutes apart. oldsecs starts at
-            ' second 0, so a first row at second 0 is skipped too.
-            If olddate.Second = oldsecs.Second Then
+            ' Consecutive rows in the same second are dropped. The whole time is compared to the
+            ' second, so rows whole minutes apart and a first row at second 0 are kept.
+            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
                 oldsecs = olddate
                 Continue For
             End If
@@ -300,9 +301,9 @@ Public Class Form1
             ' Band index from 1 to framesize. Example: lowAlt 0, highAlt 1000, framesize 5,
             ' currentAlt 350 gives 0.35 * 5 = 1.75, which rounds up to band 2.
             Dim bh As Integer = Math.Ceiling((((currentAlt - lowAlt) / (highAlt - lowAlt)) * framesize))
-            ' Only a point exactly at lowAlt gives 0. Band files start at 1, so it joins the
+            ' A point at or below lowAlt gives 0 or less. Band files start at 1, so it joins the
             ' lowest band.
-            If bh = 0 Then bh = 1
+            If bh < 1 Then bh = 1
             ' In manual scale a point above highAlt would exceed framesize, so it is held in the
             ' top band.
             If bh > framesize Then bh = framesize
@@ -378,7 +379,7 @@ Public Class Form1
 
         For i As Integer = 0 To dgvcount
             olddate = DGV1.Rows(i).Cells(0).Value
-            If olddate.Second = oldsecs.Second Then
+            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
                 oldsecs = olddate
                 Continue For
             End If
@@ -415,7 +416,7 @@ Public Class Form1
         For i As Integer = 0 To dgvcount
             nd = DGV1.Rows(i).Cells(0).Value
             If nd.Second Mod secFilter.Text = 0 Then
-                If nd.Second = od.Second Then
+                If nd.Ticks \ TimeSpan.TicksPerSecond = od.Ticks \ TimeSpan.TicksPerSecond Then
                     od = nd
                     Continue For
                 End If
@@ -443,7 +444,7 @@ Public Class Form1
             ' Keeps rows whose whole seconds since the first row are a multiple of the filter.
             ' Example: filter 5 with rows at 0, 3, 5, 7 and 10 s keeps 0, 5 and 10.
             If CInt(span.TotalSeconds) Mod secFilter.Text = 0 Then      'modulo time
-                If nd.Second = od.Second Then
+                If nd.Ticks \ TimeSpan.TicksPerSecond = od.Ticks \ TimeSpan.TicksPerSecond Then
                     od = nd
                     Continue For
                 End If

@@ -183,10 +183,18 @@ Public Class FormTests
         Assert.Equal(m2f(1500), CDbl(joint(3)), 6)
         Assert.Equal(joint.Take(2), start.Take(2))
         Assert.Equal("1", start(2))
+        ' One altitude for every row puts every point in band 1.
+        Track(1200, 1200, 1200)
+        form.Button3.PerformClick()
+        Assert.Equal(3, BandPoints(1).Length)
+        ' A start at sea level that dips below it is drawn, with minAlt at its Minimum of 0.
+        Track(0, -2, 800)
+        form.Button3.PerformClick()
+        Assert.Equal({0D, CDec(m2f(800))}, {form.minAlt.Value, form.maxAlt.Value})
     End Sub
 
     <Fact>
-    Public Sub DrawColour_ManualScaleHoldsAHighPointInTheTopBand()
+    Public Sub DrawColour_ManualScaleHoldsPointsOutsideTheRangeInTheEndBands()
         Track(300, 900, 3000)
         settings.colours = 4
         settings.autoscale = False
@@ -197,6 +205,10 @@ Public Class FormTests
         Assert.Single(BandPoints(1).Skip(1))
         Assert.Equal(2, BandPoints(3).Length)
         Assert.Single(BandPoints(4))
+        ' A point more than a band below the minimum joins band 1 too.
+        settings.minalt = 2000
+        form.Button3.PerformClick()
+        Assert.Equal(2, BandPoints(1).Length)
     End Sub
 
     <Fact>
