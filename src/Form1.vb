@@ -466,7 +466,7 @@ Public Class Form1
 
 #Region " Callbacks "
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindBtn.Click
+    Private Sub FindBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindBtn.Click
         If Not OEfound Then Exit Sub
         update_Data()
         If dgvcount < 1 Then Exit Sub
@@ -663,7 +663,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub maxAlt_Validating(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxAlt.ValueChanged
+    Private Sub maxAlt_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxAlt.ValueChanged
         ' This and minAlt_ValueChanged keep a gap of at least 50. maxAlt's Minimum of 50 leaves
         ' room for minAlt at 0.
         If maxAlt.Value < minAlt.Value + 50 Then
@@ -682,7 +682,7 @@ Public Class Form1
         My.Settings.minalt = _ArrowAMin
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settingsButton.Click
+    Private Sub settingsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settingsButton.Click
         If SettingsBox.Visible Then
             SettingsBox.Visible = False
             DGV1.Visible = False
