@@ -172,7 +172,7 @@ Public Class Form1
             sw.WriteLine(plotStr)
         End Using
 
-        oziLoadTrackFile(800, appData & "tempTask.plt")
+        oziLoadTrackFile(trkno, appData & "tempTask.plt")
 
         IO.File.Delete(appData & "tempTask.plt")
 
@@ -457,7 +457,7 @@ Public Class Form1
             sw.WriteLine(plotStr)
         End Using
 
-        oziLoadTrackFile(800, appData & "tempTask.plt")
+        oziLoadTrackFile(trkno, appData & "tempTask.plt")
         IO.File.Delete(appData & "tempTask.plt")
 
     End Sub
@@ -657,7 +657,7 @@ Public Class Form1
         For i As Integer = trkno To trkno + My.Settings.colours
             oziSetTrackWidth(i, My.Settings.trkWidth)
             ' The outline track trkno keeps its extra 4 width, matching the colour draw.
-            If i = 800 Then oziSetTrackWidth(i, My.Settings.trkWidth + 4)
+            If i = trkno Then oziSetTrackWidth(i, My.Settings.trkWidth + 4)
         Next
         oziRefreshMap()
 
