@@ -281,11 +281,6 @@ Public Class Form1
             st_lat = CDec(DGV1.Rows(i).Cells(4).Value).ToString(CultureInfo.InvariantCulture)
             st_lon = CDec(DGV1.Rows(i).Cells(5).Value).ToString(CultureInfo.InvariantCulture)
 
-            Dim mlat As Decimal = CDec(st_lat)
-            Dim mlon As Decimal = CDec(st_lon)
-            Dim mls1 As String = mlat.ToString(CultureInfo.InvariantCulture)
-            Dim mls2 As String = mlon.ToString(CultureInfo.InvariantCulture)
-
             ' PLT stores time as an OLE Automation date, a fractional day count.
             Dim bdate As Double = olddate.ToOADate
 
@@ -356,8 +351,7 @@ Public Class Form1
 
         ' Only bands 1..framesize are loaded; the file at trkno itself is not used as a band.
         For j As Integer = trkno + 1 To trkno + framesize
-            Dim trk As Integer = j
-            oziLoadTrackFile(trk, appData & "History_" & j & ".plt")
+            oziLoadTrackFile(j, appData & "History_" & j & ".plt")
             ProgressBar1.Increment(1)
             ProgressBar1.Refresh()
         Next
