@@ -152,19 +152,19 @@ Public Class Form1
 
         PrepPlot("History", My.Settings.trkWidth, ColourToRGB(TRC.BackColor.ToArgb))
 
-        Dim olddate As New DateTime
+        Dim rowdate As New DateTime
         Dim oldsecs As New DateTime
 
         For i As Integer = 0 To dgvcount
-            olddate = DGV1.Rows(i).Cells(0).Value
-            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
-                oldsecs = olddate
+            rowdate = DGV1.Rows(i).Cells(0).Value
+            If rowdate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
+                oldsecs = rowdate
                 Continue For
             End If
 
-            writePlotHistory(DGV1.Rows(i).Cells(4).Value, DGV1.Rows(i).Cells(5).Value, 0, DGV1.Rows(i).Cells(1).Value, olddate)
+            writePlotHistory(DGV1.Rows(i).Cells(4).Value, DGV1.Rows(i).Cells(5).Value, 0, DGV1.Rows(i).Cells(1).Value, rowdate)
 
-            oldsecs = olddate
+            oldsecs = rowdate
         Next
 
         ' Opened for append, but the file is deleted after each load, so it normally starts empty.
@@ -226,12 +226,12 @@ Public Class Form1
 
         Me.Refresh()
         Dim trackName As String = Nothing
-        Dim framesize As Integer = My.Settings.colours
+        Dim bandCount As Integer = My.Settings.colours
 
         ' Each band file is rewritten (append False) with a fresh PrepPlot header, so points from
         ' a previous draw do not remain.
-        For i As Integer = 1 To framesize
-            colourShade(framesize, i, colorShade)
+        For i As Integer = 1 To bandCount
+            colourShade(bandCount, i, colorShade)
             incrcolour = ColourToRGB(colorShade.ToArgb)
             trackName = appData & "History_" & i + trkno & ".plt"
             PrepPlot("History_" & i + trkno, My.Settings.trkWidth, incrcolour)
@@ -245,11 +245,11 @@ Public Class Form1
         ' Track trkno is drawn black and 4 wider. It is loaded before the band tracks and forms an
         ' outline around them.
         PrepPlot("History", My.Settings.trkWidth + 4, ColourToRGB(Color.Black.ToArgb))
-        Dim olddate As New DateTime
+        Dim rowdate As New DateTime
         Dim oldsecs As New DateTime
         Dim st_lat As String = Nothing
         Dim st_lon As String = Nothing
-        Dim counter As Integer = 1
+        Dim brk As Integer = 1
         Dim tColour As Integer = 0
 
 
@@ -273,7 +273,7 @@ Public Class Form1
             If ProgressBar1.Value Mod tinc = 0 Then
                 ProgressBar1.Refresh()
             End If
-            olddate = DGV1.Rows(i).Cells(0).Value
+            rowdate = DGV1.Rows(i).Cells(0).Value
             currentAlt = DGV1.Rows(i).Cells(1).Value
 
             ' Invariant culture keeps '.' as the decimal separator. A ',' would add fields to the
@@ -282,36 +282,36 @@ Public Class Form1
             st_lon = CDec(DGV1.Rows(i).Cells(5).Value).ToString(CultureInfo.InvariantCulture)
 
             ' PLT stores time as an OLE Automation date, a fractional day count.
-            Dim bdate As Double = olddate.ToOADate
+            Dim bdate As Double = rowdate.ToOADate
 
-            If tColour = 0 Then counter = 1
+            If tColour = 0 Then brk = 1
 
             ' Consecutive rows in the same second are dropped. The whole time is compared to the
             ' second, so rows whole minutes apart and a first row at second 0 are kept.
-            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
-                oldsecs = olddate
+            If rowdate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
+                oldsecs = rowdate
                 Continue For
             End If
 
-            ' Band index from 1 to framesize. Example: lowAlt 0, highAlt 1000, framesize 5,
+            ' Band index from 1 to bandCount. Example: lowAlt 0, highAlt 1000, bandCount 5,
             ' currentAlt 350 gives 0.35 * 5 = 1.75, which rounds up to band 2.
-            Dim bh As Integer = Math.Ceiling((((currentAlt - lowAlt) / (highAlt - lowAlt)) * framesize))
+            Dim bh As Integer = Math.Ceiling((((currentAlt - lowAlt) / (highAlt - lowAlt)) * bandCount))
             ' A point at or below lowAlt gives 0 or less. Band files start at 1, so it joins the
             ' lowest band.
             If bh < 1 Then bh = 1
-            ' In manual scale a point above highAlt would exceed framesize, so it is held in the
+            ' In manual scale a point above highAlt would exceed bandCount, so it is held in the
             ' top band.
-            If bh > framesize Then bh = framesize
+            If bh > bandCount Then bh = bandCount
 
             If bh = tColour Then
-                counter = 0
+                brk = 0
             Else
-                counter = 1
+                brk = 1
             End If
 
             ' On a band change the point is also appended to the previous band's file, so that
             ' band's segment reaches the point where the next one starts.
-            If counter = 1 Then
+            If brk = 1 Then
                 Line1 = st_lat & "," & st_lon & ",0," _
                 & m2f(currentAlt) & ",0," & bdate
                 trackName = appData & "History_" & tColour + trkno & ".plt"
@@ -321,12 +321,12 @@ Public Class Form1
                 End Using
             End If
 
-            ' Here counter is the PLT break field. It is 1 when this point starts a new segment in
+            ' Here brk is the PLT break field. It is 1 when this point starts a new segment in
             ' the new band's file, and 0 when it continues the current one.
-            Line1 = st_lat & "," & st_lon & "," & counter _
+            Line1 = st_lat & "," & st_lon & "," & brk _
                 & "," & m2f(currentAlt) & ",0," & bdate
 
-            writePlotHistory(st_lat, st_lon, 0, currentAlt, olddate)
+            writePlotHistory(st_lat, st_lon, 0, currentAlt, rowdate)
 
             trackName = appData & "History_" & bh + trkno & ".plt"
 
@@ -335,7 +335,7 @@ Public Class Form1
             End Using
 
             tColour = bh
-            oldsecs = olddate
+            oldsecs = rowdate
 
         Next
 
@@ -346,11 +346,11 @@ Public Class Form1
         oziLoadTrackFile(trkno, appData & "tempTask.plt")
 
         ProgressBar1.Minimum = 0
-        ProgressBar1.Maximum = framesize
+        ProgressBar1.Maximum = bandCount
         ProgressBar1.Value = 0
 
-        ' Only bands 1..framesize are loaded; the file at trkno itself is not used as a band.
-        For j As Integer = trkno + 1 To trkno + framesize
+        ' Only bands 1..bandCount are loaded; the file at trkno itself is not used as a band.
+        For j As Integer = trkno + 1 To trkno + bandCount
             oziLoadTrackFile(j, appData & "History_" & j & ".plt")
             ProgressBar1.Increment(1)
             ProgressBar1.Refresh()
@@ -368,18 +368,18 @@ Public Class Form1
 
         PrepPlot("History", My.Settings.trkWidth, ColourToRGB(TRC.BackColor.ToArgb))
 
-        Dim olddate As New DateTime
+        Dim rowdate As New DateTime
         Dim oldsecs As New DateTime
 
         For i As Integer = 0 To dgvcount
-            olddate = DGV1.Rows(i).Cells(0).Value
-            If olddate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
-                oldsecs = olddate
+            rowdate = DGV1.Rows(i).Cells(0).Value
+            If rowdate.Ticks \ TimeSpan.TicksPerSecond = oldsecs.Ticks \ TimeSpan.TicksPerSecond Then
+                oldsecs = rowdate
                 Continue For
             End If
 
             oziCreateTrackPoint(799, 1, DGV1.Rows(i).Cells(4).Value, DGV1.Rows(i).Cells(5).Value, DGV1.Rows(i).Cells(1).Value, -777)
-            oldsecs = olddate
+            oldsecs = rowdate
         Next
 
         oziShowTrack(799)
